@@ -36,7 +36,7 @@ Public Class SettingsFrm
         ' Access date literals read month first, so M/D/Y is built whatever the locale. Both
         ' bounds are midnight, so records closing during the "till" day are kept. Only closed
         ' records are deleted.
-        mycmd.CommandText = "DELETE FROM Transactions WHERE (Transactions.InDate >= #" & Month(ClearFromPK.EditValue) & "/" & Day(ClearFromPK.EditValue) & "/" & Year(ClearFromPK.EditValue) & " 0:00:00#) And (Transactions.OutDate <= #" & Month(ClearTillPK.EditValue) & "/" & Day(ClearTillPK.EditValue) & "/" & Year(ClearTillPK.EditValue) & " 0:00:00#) AND (Transactions.TransClosed = true)"
+        mycmd.CommandText = "DELETE FROM Transactions WHERE (Transactions.InDate >= #" & Month(ClearFromPK.EditValue) & "/" & DateAndTime.Day(ClearFromPK.EditValue) & "/" & Year(ClearFromPK.EditValue) & " 0:00:00#) And (Transactions.OutDate <= #" & Month(ClearTillPK.EditValue) & "/" & DateAndTime.Day(ClearTillPK.EditValue) & "/" & Year(ClearTillPK.EditValue) & " 0:00:00#) AND (Transactions.TransClosed = true)"
         mycnn.Open()
         mycmd.ExecuteNonQuery()
         MsgBox("Данные за выбранный период удалены.")
