@@ -1,8 +1,6 @@
 ' Stands in for Jet / OLE DB: the Jet SQL dialect the program writes is turned into SQLite SQL
 ' here (Mono's System.Data.OleDb only throws "not implemented" and there is no Jet engine off
 ' Windows), and the Jet functions SQLite lacks are registered as SQLite functions.
-Imports System.Globalization
-Imports System.Text
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
@@ -13,7 +11,7 @@ Namespace Global.System.Data.OleDb
         Public Const StoredDateFormat As String = "yyyy-MM-dd HH:mm:ss"
 
         Public Function FormatDate(ByVal d As DateTime) As String
-            Return d.ToString(StoredDateFormat, CultureInfo.InvariantCulture)
+            Return d.ToString(StoredDateFormat, Globalization.CultureInfo.InvariantCulture)
         End Function
 
         ''' <summary>
@@ -22,7 +20,7 @@ Namespace Global.System.Data.OleDb
         ''' become 'yyyy-MM-dd HH:mm:ss'. Returns the number of ? placeholders.
         ''' </summary>
         Public Function Translate(ByVal sql As String, ByRef placeholders As Integer) As String
-            Dim sb As New StringBuilder(sql.Length + 16)
+            Dim sb As New Text.StringBuilder(sql.Length + 16)
             Dim i As Integer = 0
             placeholders = 0
             Do While i < sql.Length
@@ -30,7 +28,7 @@ Namespace Global.System.Data.OleDb
                 Select Case c
                     Case "'"c
                         Dim j As Integer = i + 1
-                        Dim text As New StringBuilder()
+                        Dim text As New Text.StringBuilder()
                         Do While j < sql.Length
                             If sql(j) = "'"c Then
                                 If j + 1 < sql.Length AndAlso sql(j + 1) = "'"c Then
@@ -59,7 +57,7 @@ Namespace Global.System.Data.OleDb
                     Case "#"c
                         Dim j As Integer = sql.IndexOf("#"c, i + 1)
                         Dim d As DateTime
-                        If j > i AndAlso DateTime.TryParse(sql.Substring(i + 1, j - i - 1), CultureInfo.InvariantCulture, DateTimeStyles.AllowWhiteSpaces, d) Then
+                        If j > i AndAlso DateTime.TryParse(sql.Substring(i + 1, j - i - 1), Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.AllowWhiteSpaces, d) Then
                             ' Jet date literals are month first whatever the locale.
                             sb.Append("'"c).Append(FormatDate(d)).Append("'"c)
                             i = j + 1
@@ -68,7 +66,7 @@ Namespace Global.System.Data.OleDb
                             i += 1
                         End If
                     Case "?"c
-                        sb.Append("@p").Append(placeholders.ToString(CultureInfo.InvariantCulture))
+                        sb.Append("@p").Append(placeholders.ToString(Globalization.CultureInfo.InvariantCulture))
                         placeholders += 1
                         i += 1
                     Case Else
@@ -89,8 +87,8 @@ Namespace Global.System.Data.OleDb
             If t.Length < 8 OrElse Not Char.IsDigit(t(0)) Then Return False
             If Not Regex.IsMatch(t, "\d:\d\d") Then Return False
             If Not Regex.IsMatch(t, "\d[./-]\d") Then Return False
-            If DateTime.TryParseExact(t, {StoredDateFormat, "yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-ddTHH:mm:ss", "yyyy-MM-dd HH:mm"}, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return True
-            Return DateTime.TryParse(t, CultureInfo.CurrentCulture, DateTimeStyles.None, d)
+            If DateTime.TryParseExact(t, {StoredDateFormat, "yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-ddTHH:mm:ss", "yyyy-MM-dd HH:mm"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d) Then Return True
+            Return DateTime.TryParse(t, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None, d)
         End Function
 
         ''' <summary>Reads a date argument of a SQL function: stored text, a number of days (OLE date) or a DateTime.</summary>
@@ -103,8 +101,8 @@ Namespace Global.System.Data.OleDb
             If TypeOf v Is String Then
                 Dim s As String = CStr(v)
                 If TryParseCultureDateTime(s, d) Then Return True
-                Return DateTime.TryParse(s, CultureInfo.InvariantCulture, DateTimeStyles.None, d) OrElse
-                       DateTime.TryParse(s, CultureInfo.CurrentCulture, DateTimeStyles.None, d)
+                Return DateTime.TryParse(s, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d) OrElse
+                       DateTime.TryParse(s, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None, d)
             End If
             If TypeOf v Is Double OrElse TypeOf v Is Long OrElse TypeOf v Is Integer Then
                 d = DateTime.FromOADate(Convert.ToDouble(v))
@@ -161,7 +159,7 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If args(0) Is Nothing OrElse TypeOf args(0) Is DBNull Then Return DBNull.Value
-            Return Math.Round(Convert.ToDouble(args(0), CultureInfo.InvariantCulture))
+            Return Math.Round(Convert.ToDouble(args(0), Globalization.CultureInfo.InvariantCulture))
         End Function
     End Class
 
@@ -173,7 +171,7 @@ Namespace Global.System.Data.OleDb
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If args(0) Is Nothing OrElse TypeOf args(0) Is DBNull Then Return DBNull.Value
             Dim n As Integer = If(args(1) Is Nothing OrElse TypeOf args(1) Is DBNull, 0, Convert.ToInt32(args(1)))
-            Return Math.Round(Convert.ToDouble(args(0), CultureInfo.InvariantCulture), Math.Max(0, Math.Min(15, n)))
+            Return Math.Round(Convert.ToDouble(args(0), Globalization.CultureInfo.InvariantCulture), Math.Max(0, Math.Min(15, n)))
         End Function
     End Class
 

@@ -91,7 +91,10 @@ Public Class AdminTests
                          Type(edit.CommTxt, "стажёр")
                          edit.SaveUserBtn.PerformClick()
                      End Sub)
-            d.OnForm(Sub(f) DirectCast(f, MiniPunch.EditJobsFrm).AddJobBtn.PerformClick() : f.Close())
+            d.OnForm(Sub(f)
+                         DirectCast(f, MiniPunch.EditJobsFrm).AddJobBtn.PerformClick()
+                         f.Close()
+                     End Sub)
             ' Then edited: the code changes, the rest stays.
             d.OnForm(Sub(f)
                          Dim edit As MiniPunch.EditUserFrm = DirectCast(f, MiniPunch.EditUserFrm)
@@ -184,7 +187,7 @@ Public Class AdminTests
         Assert.False(CBool(GetDBValue("Settings", "closeafterreg")))
         Assert.False(CBool(GetDBValue("Settings", "AlwaysOnTop")))
         Using d As New Dialogs()
-            Dim login As MiniPunch.LoginFrm = Login(d)
+            Dim login As MiniPunch.LoginFrm = ShowLogin(d)
             Assert.Equal("Свернуть", login.ExitBtn.Text)
         End Using
     End Sub
@@ -247,7 +250,7 @@ Public Class AdminTests
         End Using
         Assert.Equal("5", Db.Scalar("SELECT PPP FROM Settings"))
         Using d As New Dialogs()
-            Dim login As MiniPunch.LoginFrm = Login(d)
+            Dim login As MiniPunch.LoginFrm = ShowLogin(d)
             Enter("111")
             Assert.Equal({"Сотрудника с таким паролем не существует"}, d.Messages)
             Enter("5")

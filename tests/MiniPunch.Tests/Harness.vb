@@ -75,6 +75,7 @@ Friend Class Dialogs
     Private ReadOnly Answers As New Queue(Of DialogResult)
     Private ReadOnly FormActions As New Queue(Of Action(Of Form))
     Private ReadOnly Seen As New HashSet(Of Form)
+    Private ReadOnly Shown As New HashSet(Of Form)
     Private Failure As Exception
     Private WithEvents Ticker As New Timer With {.Interval = 50}
 
@@ -96,6 +97,7 @@ Friend Class Dialogs
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If Not f.Modal OrElse Not f.Visible OrElse Seen.Contains(f) Then Continue For
             Seen.Add(f)
+            Shown.Add(f)
             Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If text IsNot Nothing Then
                 Messages.Add(CStr(text.GetValue(f)))
@@ -130,7 +132,13 @@ Friend Class Dialogs
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Ticker.Stop()
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+        ' Every window is disposed here: Mono fails when the finalizer disposes a form with an owner.
+        Shown.UnionWith(Application.OpenForms.Cast(Of Form)())
+        For Each field As FieldInfo In GetType(MiniPunch.My.MyProject.MyForms).GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim f As Form = TryCast(field.GetValue(Forms), Form)
+            If f IsNot Nothing Then Shown.Add(f)
+        Next
+        For Each f As Form In Shown
             f.Dispose()
         Next
         Application.DoEvents()
@@ -158,7 +166,7 @@ Friend Module Program
     End Function
 
     ''' <summary>Starts the login as the program does, past the default-password message.</summary>
-    Public Function Login(ByVal d As Dialogs) As MiniPunch.LoginFrm
+    Public Function ShowLogin(ByVal d As Dialogs) As MiniPunch.LoginFrm
         Dim f As MiniPunch.LoginFrm = Forms.LoginFrm
         f.Show()
         f.Activate()
@@ -183,7 +191,7 @@ Friend Module Typing
 
     ''' <summary>The admin password at the login: MainFrm opens.</summary>
     Public Function Admin(ByVal d As Dialogs) As MiniPunch.MainFrm
-        Login(d)
+        ShowLogin(d)
         Enter("111")
         Return Forms.MainFrm
     End Function

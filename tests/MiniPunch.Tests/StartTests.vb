@@ -45,7 +45,7 @@ Public Class StartTests
     Public Sub KeypadTypesDigitsAtTheCaretAndDeletesBeforeIt()
         Db.Fresh()
         Using d As New Dialogs()
-            Dim login As MiniPunch.LoginFrm = Login(d)
+            Dim login As MiniPunch.LoginFrm = ShowLogin(d)
             login.Btn1.PerformClick()
             login.Btn2.PerformClick()
             login.Btn3.PerformClick()
