@@ -85,6 +85,7 @@ Public Class AdminTests
                          Dim edit As MiniPunch.EditUserFrm = DirectCast(f, MiniPunch.EditUserFrm)
                          Assert.True(edit.ActiveCh.Checked)
                          edit.SelJobTxt.PerformClick()
+                         Dialogs.Activate(edit)
                          Type(edit.UserNameTxt, "Новиков")
                          Type(edit.CodeTxt, "555")
                          Type(edit.JobTxt, edit.PunchDataSet.Jobs.Select("JobTitle = 'Новая должность'")(0)("JobID"))
@@ -106,7 +107,7 @@ Public Class AdminTests
             Assert.Empty(d.Messages)
             Assert.Equal(2, shown)
         End Using
-        Assert.Equal("Новиков|556|Новая должность|стажёр|1", Db.Scalar("SELECT name || '|' || code || '|' || JobTitle || '|' || Comment || '|' || Active FROM users INNER JOIN Jobs ON users.JobID = Jobs.JobID WHERE name = 'Новиков'"))
+        Assert.Equal("Новиков|556|Новая должность|стажёр|1", Db.Scalar("SELECT name || '|' || code || '|' || ifnull(JobTitle, '-') || '|' || ifnull(Comment, '-') || '|' || Active FROM users LEFT JOIN Jobs ON users.JobID = Jobs.JobID WHERE name = 'Новиков'"))
     End Sub
 
     <Fact>
@@ -200,7 +201,7 @@ Public Class AdminTests
         Db.AddShift(id, #2/28/2026 8:00:00 PM#, #3/1/2026 4:00:00 AM#, 100)  ' starts before
         Db.AddShift(id, #3/10/2026 8:00:00 AM#, #3/10/2026 12:00:00 PM#, 100) ' ends on the till day
         Db.AddShift(id, #3/5/2026 8:00:00 AM#, Nothing, 100)                  ' open
-        Using d As New Dialogs(DialogResult.No, DialogResult.Yes)
+        Using d As New Dialogs(DialogResult.OK, DialogResult.OK, DialogResult.No, DialogResult.Yes)
             d.OnForm(Sub(f)
                          Dim settings As MiniPunch.SettingsFrm = DirectCast(f, MiniPunch.SettingsFrm)
                          settings.ClearDBBtn.PerformClick()
@@ -215,9 +216,9 @@ Public Class AdminTests
                          settings.CancelBtn.PerformClick()
                      End Sub)
             Forms.SettingsFrm.ShowDialog()
-            Assert.Equal(6, d.Messages.Count)
+            Assert.Equal(5, d.Messages.Count)
             Assert.Equal({"Даты очистки не выбраны.", "Дата очистки 'с' больше даты очистки 'по'.", "Данные за выбранный период удалены."},
-                         {d.Messages(0), d.Messages(1), d.Messages(5)})
+                         {d.Messages(0), d.Messages(1), d.Messages(4)})
         End Using
         Assert.Equal("2026-02-28 20:00:00,2026-03-10 08:00:00,2026-03-05 08:00:00", Db.Scalar("SELECT group_concat(InDate) FROM (SELECT InDate FROM Transactions ORDER BY tid)"))
     End Sub

@@ -38,7 +38,7 @@ Public Class ClockTests
         Assert.InRange(seconds, 5400, 5401)
         Assert.Equal(Math.Round(seconds / 3600, 4), CDbl(Db.Scalar("SELECT TotalHours FROM Transactions")))
         Assert.Equal(Math.Round(12 / 3600 * seconds, 2), CDbl(Db.Scalar("SELECT TotalCost FROM Transactions")))
-        Assert.Equal(1L, CLng(Db.Scalar("SELECT TransClosed FROM Transactions")))
+        Assert.True(CBool(Db.Scalar("SELECT TransClosed FROM Transactions")))
         Assert.NotNull(Db.Scalar("SELECT OutDate FROM Transactions"))
     End Sub
 

@@ -98,6 +98,7 @@ Friend Class Dialogs
             If Not f.Modal OrElse Not f.Visible OrElse Seen.Contains(f) Then Continue For
             Seen.Add(f)
             Shown.Add(f)
+            AddHandler f.VisibleChanged, AddressOf Hidden
             Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If text IsNot Nothing Then
                 Messages.Add(CStr(text.GetValue(f)))
@@ -107,6 +108,7 @@ Friend Class Dialogs
                 Dim act As Action(Of Form) = FormActions.Dequeue()
                 f.BeginInvoke(New Action(Sub()
                                              Try
+                                                 Activate(f)
                                                  act(f)
                                              Catch ex As Exception
                                                  Failure = ex
@@ -117,6 +119,23 @@ Friend Class Dialogs
                 f.Close()
             End If
         Next
+    End Sub
+
+    ''' <summary>A window that hides is a new dialog when it shows again, even before the next tick.</summary>
+    Private Sub Hidden(ByVal sender As Object, ByVal e As EventArgs)
+        Dim f As Form = DirectCast(sender, Form)
+        If f.Visible Then Return
+        Seen.Remove(f)
+        RemoveHandler f.VisibleChanged, AddressOf Hidden
+    End Sub
+
+    ''' <summary>Makes the window the active one, as a user's click does: Mono ignores Close on a
+    ''' window while another modal one is still the active form.</summary>
+    Public Shared Sub Activate(ByVal f As Form)
+        If Form.ActiveForm Is f Then Return
+        f.Activate()
+        Shell("xdotool windowfocus " & f.Handle.ToInt64(), AppWinStyle.Hide, True, 5000)
+        WaitFor(Function() Form.ActiveForm Is f, 2000)
     End Sub
 
     ''' <summary>Lets the message loop run until the condition holds or the time is up.</summary>
@@ -187,6 +206,7 @@ Friend Module Typing
     Public Sub Type(ByVal editor As Control, ByVal value As Object)
         editor.Focus()
         CallByName(editor, "EditValue", CallType.Let, value)
+        editor.Parent.SelectNextControl(editor, True, True, True, True)
     End Sub
 
     ''' <summary>The admin password at the login: MainFrm opens.</summary>
