@@ -414,13 +414,14 @@ Namespace PunchDataSetTableAdapters
         End Function
 
         ''' <summary>
-        ''' The shifts begun within the whole days DateFrom to DateTill, of one employee (UserId,
-        ''' 0 = all) and one job (JobId, 0 = all): ReportsViewFrm.
+        ''' The shifts begun from the day DateFrom up to, not including, the day DateTill (as
+        ''' RepsParamFrm labels them), of one employee (UserId, 0 = all) and one job (JobId, 0 = all):
+        ''' ReportsViewFrm.
         ''' </summary>
         Public Function FillByParams(ByVal table As PunchDataSet.AllTransRepDataTable, ByVal DateFrom As Date, _
                                      ByVal DateTill As Date, ByVal UserId As Long, ByVal JobId As Long) As Integer
             _selectByParams.Parameters(0).Value = DateFrom.Date
-            _selectByParams.Parameters(1).Value = DateTill.Date.AddDays(1)
+            _selectByParams.Parameters(1).Value = DateTill.Date
             _selectByParams.Parameters(2).Value = CInt(UserId)
             _selectByParams.Parameters(3).Value = CInt(UserId)
             _selectByParams.Parameters(4).Value = CInt(JobId)
