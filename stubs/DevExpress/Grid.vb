@@ -125,6 +125,7 @@ Namespace DevExpress.XtraGrid
         Private dataSourceValue As Object
         Private mainViewValue As BaseView
         Private initializing As Boolean
+        Private footerPending As Boolean
 
         Public Sub New()
             grid.Name = "Grid"
@@ -146,9 +147,8 @@ Namespace DevExpress.XtraGrid
             AddHandler grid.DoubleClick, Sub(s, e) OnDoubleClick(e)
             AddHandler grid.CellFormatting, AddressOf Grid_CellFormatting
             AddHandler grid.DataError, Sub(s, e) e.ThrowException = False
-            AddHandler grid.ColumnWidthChanged, Sub(s, e) footer.Invalidate()
-            AddHandler grid.Scroll, Sub(s, e) footer.Invalidate()
-            AddHandler footer.Paint, AddressOf Footer_Paint
+            AddHandler grid.ColumnWidthChanged, Sub(s, e) FooterChanged()
+            AddHandler grid.Scroll, Sub(s, e) FooterChanged()
         End Sub
 
         ''' <summary>The list shown (a BindingSource in the designers).</summary>
@@ -194,7 +194,7 @@ Namespace DevExpress.XtraGrid
         Public Sub RefreshDataSource()
             Dim bs = TryCast(dataSourceValue, BindingSource)
             If bs IsNot Nothing Then bs.ResetBindings(False) Else grid.Refresh()
-            footer.Invalidate()
+            FooterChanged()
         End Sub
 
         ''' <summary>Writes the visible columns' captions and every row's shown values to an .xls file.</summary>
@@ -365,7 +365,7 @@ Namespace DevExpress.XtraGrid
             footer.Height = Font.Height + 8
             footer.Visible = view.OptionsView.ShowFooter
             grid.DataSource = dataSourceValue
-            footer.Invalidate()
+            FooterChanged()
         End Sub
 
         Private Sub Grid_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
@@ -378,24 +378,49 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         Private Sub List_Changed(sender As Object, e As ListChangedEventArgs)
-            footer.Invalidate()
+            FooterChanged()
         End Sub
 
-        Private Sub Footer_Paint(sender As Object, e As PaintEventArgs)
+        ''' <summary>The footer is laid out again once the pending changes are in (one BeginInvoke).</summary>
+        Private Sub FooterChanged()
+            If Not ShowsFooter OrElse Not IsHandleCreated OrElse footerPending Then Return
+            footerPending = True
+            BeginInvoke(New MethodInvoker(Sub()
+                                              footerPending = False
+                                              If Not IsDisposed Then UpdateFooter()
+                                          End Sub))
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            FooterChanged()
+        End Sub
+
+        ''' <summary>The footer: one label per column with a Sum item, under that column, showing its total.</summary>
+        Private Sub UpdateFooter()
             Dim x = If(grid.RowHeadersVisible, grid.RowHeadersWidth, 0) - grid.HorizontalScrollingOffset
-            Using fmt As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap,
-                                                .LineAlignment = StringAlignment.Center}
-                For Each c As DataGridViewColumn In grid.Columns
-                    If Not c.Visible Then Continue For
-                    Dim col = TryCast(c.Tag, GridColumn)
-                    Dim text = If(col Is Nothing, "", FooterText(col))
-                    If text <> "" Then
-                        Dim rect As New RectangleF(x + 2, 0, c.Width - 4, footer.Height)
-                        e.Graphics.DrawString(text, Font, SystemBrushes.ControlText, rect, fmt)
+            Dim used As New HashSet(Of String)
+            For Each c As DataGridViewColumn In grid.Columns
+                If Not c.Visible Then Continue For
+                Dim col = TryCast(c.Tag, GridColumn)
+                Dim text = If(col Is Nothing, "", FooterText(col))
+                Dim key = If(c.Name = "", "Column" & c.Index, c.Name)
+                If text <> "" Then
+                    Dim lab = TryCast(footer.Controls(key), Label)
+                    If lab Is Nothing Then
+                        lab = New Label With {.Name = key, .AutoSize = False, .AutoEllipsis = True,
+                                              .TextAlign = ContentAlignment.MiddleLeft}
+                        footer.Controls.Add(lab)
                     End If
-                    x += c.Width
-                Next
-            End Using
+                    lab.Bounds = New Rectangle(x + 2, 0, Math.Max(c.Width - 4, 0), footer.Height)
+                    If lab.Text <> text Then lab.Text = text
+                    used.Add(key)
+                End If
+                x += c.Width
+            Next
+            For Each lab In footer.Controls.Cast(Of Control)().Where(Function(l) Not used.Contains(l.Name)).ToArray()
+                lab.Dispose()
+            Next
         End Sub
     End Class
 
