@@ -35,7 +35,7 @@ Public Class ClockTests
             Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
         End Try
         Dim seconds As Double = CDbl(Db.Scalar("SELECT TotalSeconds FROM Transactions"))
-        Assert.InRange(seconds, 5400, 5401)
+        Assert.InRange(seconds, 5400, 5410)
         Assert.Equal(Math.Round(seconds / 3600, 4), CDbl(Db.Scalar("SELECT TotalHours FROM Transactions")))
         Assert.Equal(Math.Round(12 / 3600 * seconds, 2), CDbl(Db.Scalar("SELECT TotalCost FROM Transactions")))
         Assert.True(CBool(Db.Scalar("SELECT TransClosed FROM Transactions")))

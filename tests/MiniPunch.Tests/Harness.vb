@@ -63,10 +63,11 @@ Friend Module Db
 End Module
 
 ''' <summary>
-''' Answers the modal windows a job opens, in the order they come: a message box gets the next
-''' DialogResult given (OK when none is left) and its text is kept in Messages; a form of the
-''' program gets the next action given for it, or is closed. Everything left open is closed on Dispose, which also
-''' reports what failed inside an action.
+''' Answers the modal windows a job opens, in the order they come: a question (a message box of
+''' more than one button) gets the next DialogResult given, any other message box OK, and the text
+''' of each is kept in Messages; a form of the program gets the next action given for it, or is
+''' closed. Everything left open is closed on Dispose, which also reports what failed inside an
+''' action.
 ''' </summary>
 Friend Class Dialogs
     Implements IDisposable
@@ -102,7 +103,8 @@ Friend Class Dialogs
             Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If text IsNot Nothing Then
                 Messages.Add(CStr(text.GetValue(f)))
-                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+                Dim question As Boolean = f.Controls.OfType(Of Button)().Count() > 1
+                f.DialogResult = If(question AndAlso Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
             ElseIf FormActions.Count > 0 Then
                 ' Run later from the message loop, so that a dialog the action opens is answered too.
                 Dim act As Action(Of Form) = FormActions.Dequeue()
