@@ -190,7 +190,7 @@ Friend Module Program
     Public Function ShowLogin(ByVal d As Dialogs) As MiniPunch.LoginFrm
         Dim f As MiniPunch.LoginFrm = Forms.LoginFrm
         f.Show()
-        f.Activate()
+        Dialogs.Activate(f)
         d.Messages.Clear()
         Return f
     End Function
