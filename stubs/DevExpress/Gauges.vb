@@ -74,18 +74,12 @@ End Namespace
 Namespace DevExpress.XtraGauges.Win
 
     Public Class GaugeCollection
-        Inherits System.Collections.ObjectModel.Collection(Of DevExpress.XtraGauges.Base.IGauge)
+        Inherits DevExpress.Utils.ItemCollection(Of DevExpress.XtraGauges.Base.IGauge)
 
         Private ReadOnly owner As Control
 
         Friend Sub New(owner As Control)
             Me.owner = owner
-        End Sub
-
-        Public Sub AddRange(gauges As DevExpress.XtraGauges.Base.IGauge())
-            For Each g In gauges
-                Add(g)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As DevExpress.XtraGauges.Base.IGauge)
@@ -141,13 +135,7 @@ Namespace DevExpress.XtraGauges.Win.Gauges.Digital
     End Class
 
     Public Class DigitalBackgroundLayerCollection
-        Inherits System.Collections.ObjectModel.Collection(Of DigitalBackgroundLayerComponent)
-
-        Public Sub AddRange(layers As DigitalBackgroundLayerComponent())
-            For Each l In layers
-                Add(l)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.ItemCollection(Of DigitalBackgroundLayerComponent)
     End Class
 
     ''' <summary>A digital display showing Text inside Bounds of its GaugeControl.</summary>

@@ -69,33 +69,15 @@ Namespace DevExpress.XtraGrid
     End Class
 
     Public Class GridSummaryItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GridSummaryItem)
-
-        Public Sub AddRange(items As GridSummaryItem())
-            For Each it In items
-                Add(it)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.ItemCollection(Of GridSummaryItem)
     End Class
 
     Public Class ViewCollection
-        Inherits System.Collections.ObjectModel.Collection(Of BaseView)
-
-        Public Sub AddRange(views As BaseView())
-            For Each v In views
-                Add(v)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.ItemCollection(Of BaseView)
     End Class
 
     Public Class RepositoryItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RepositoryItem)
-
-        Public Sub AddRange(items As RepositoryItem())
-            For Each it In items
-                Add(it)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.ItemCollection(Of RepositoryItem)
     End Class
 
     ''' <summary>A button of the grid's record navigator (stored only; no navigator is shown).</summary>
@@ -457,13 +439,7 @@ Namespace DevExpress.XtraGrid.Columns
     End Class
 
     Public Class GridColumnCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GridColumn)
-
-        Public Sub AddRange(columns As GridColumn())
-            For Each c In columns
-                Add(c)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.ItemCollection(Of GridColumn)
     End Class
 
 End Namespace

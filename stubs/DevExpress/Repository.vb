@@ -24,13 +24,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class EditorButtonCollection
-        Inherits System.Collections.ObjectModel.Collection(Of EditorButton)
-
-        Public Sub AddRange(buttons As EditorButton())
-            For Each b In buttons
-                Add(b)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.ItemCollection(Of EditorButton)
     End Class
 
     ''' <summary>A column of a lookup's drop-down list (field name and caption).</summary>
@@ -48,13 +42,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class LookUpColumnInfoCollection
-        Inherits System.Collections.ObjectModel.Collection(Of LookUpColumnInfo)
-
-        Public Sub AddRange(columns As LookUpColumnInfo())
-            For Each c In columns
-                Add(c)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.ItemCollection(Of LookUpColumnInfo)
     End Class
 
     ''' <summary>One choice of a RadioGroup: the value it stands for and its caption.</summary>

@@ -89,6 +89,17 @@ Namespace DevExpress.Utils
         End Property
     End Class
 
+
+    ''' <summary>The collections the designers fill with AddRange.</summary>
+    Public Class ItemCollection(Of T)
+        Inherits System.Collections.ObjectModel.Collection(Of T)
+
+        Public Sub AddRange(items As T())
+            For Each it In items
+                Add(it)
+            Next
+        End Sub
+    End Class
 End Namespace
 
 Namespace DevExpress.LookAndFeel
