@@ -8,6 +8,8 @@ Public Class EditUserFrm
         If UserAddMode = False Then
             Me.UsersTableAdapter.FillByUID(Me.PunchDataSet.users, EditedUserId)
         Else
+            ' Mono's BindingSource.AddNew keeps the position on a row left from an earlier use of this form.
+            Me.PunchDataSet.users.Clear()
             Me.UsersBindingSource.AddNew()
             ' New employees start out active.
             Me.ActiveCh.Checked = True

@@ -87,6 +87,19 @@ Namespace DevExpress.XtraEditors
             appearanceValue = New AppearanceObject(Me)
         End Sub
 
+        ''' <summary>The picture; it stands before the caption unless ImageLocation centres it.</summary>
+        Public Shadows Property Image As Image
+            Get
+                Return MyBase.Image
+            End Get
+            Set(value As Image)
+                MyBase.Image = value
+                If value IsNot Nothing AndAlso imageLocationValue <> ImageLocation.MiddleCenter Then
+                    TextImageRelation = TextImageRelation.ImageBeforeText
+                End If
+            End Set
+        End Property
+
         Public ReadOnly Property Appearance As AppearanceObject
             Get
                 Return appearanceValue
@@ -101,7 +114,10 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As ImageLocation)
                 imageLocationValue = value
-                If value = ImageLocation.MiddleCenter Then ImageAlign = ContentAlignment.MiddleCenter
+                If value = ImageLocation.MiddleCenter Then
+                    ImageAlign = ContentAlignment.MiddleCenter
+                    TextImageRelation = TextImageRelation.Overlay
+                End If
             End Set
         End Property
     End Class

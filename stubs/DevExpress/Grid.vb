@@ -299,6 +299,13 @@ Namespace DevExpress.XtraGrid
             Return ""
         End Function
 
+        ''' <summary>The font the rows are drawn in; the footer and the printed rows use it too.</summary>
+        Friend ReadOnly Property RowFont As Font
+            Get
+                Return If(grid.DefaultCellStyle.Font, grid.Font)
+            End Get
+        End Property
+
         Friend ReadOnly Property ShowsFooter As Boolean
             Get
                 Dim view = TryCast(mainViewValue, GridView)
@@ -344,7 +351,7 @@ Namespace DevExpress.XtraGrid
                 grid.Columns.Add(c)
             Next
             grid.SelectionMode = If(anyEditable, DataGridViewSelectionMode.CellSelect, DataGridViewSelectionMode.FullRowSelect)
-            footer.Height = Font.Height + 8
+            footer.Height = RowFont.Height + 8
             footer.Visible = view.OptionsView.ShowFooter
             grid.DataSource = dataSourceValue
             FooterChanged()
@@ -378,9 +385,11 @@ Namespace DevExpress.XtraGrid
             FooterChanged()
         End Sub
 
-        ''' <summary>The footer: one label per column with a Sum item, under that column, showing its total.</summary>
+        ''' <summary>The footer: one label per column with a Sum item, under that column, showing its total.
+        ''' A total wider than its column (Mono's fonts are wider than the designer's) takes room from the right.</summary>
         Private Sub UpdateFooter()
             Dim x = If(grid.RowHeadersVisible, grid.RowHeadersWidth, 0) - grid.HorizontalScrollingOffset
+            Dim nextLeft = x
             Dim used As New HashSet(Of String)
             For Each c As DataGridViewColumn In grid.Columns
                 If Not c.Visible Then Continue For
@@ -391,10 +400,13 @@ Namespace DevExpress.XtraGrid
                     Dim lab = TryCast(footer.Controls(key), Label)
                     If lab Is Nothing Then
                         lab = New Label With {.Name = key, .AutoSize = False, .AutoEllipsis = True,
-                                              .TextAlign = ContentAlignment.MiddleLeft}
+                                              .TextAlign = ContentAlignment.MiddleLeft, .Font = RowFont}
                         footer.Controls.Add(lab)
                     End If
-                    lab.Bounds = New Rectangle(x + 2, 0, Math.Max(c.Width - 4, 0), footer.Height)
+                    Dim left = Math.Max(x + 2, nextLeft)
+                    Dim width = Math.Max(c.Width - 4, TextRenderer.MeasureText(text, lab.Font).Width)
+                    lab.Bounds = New Rectangle(left, 0, width, footer.Height)
+                    nextLeft = left + width
                     If lab.Text <> text Then lab.Text = text
                     used.Add(key)
                 End If

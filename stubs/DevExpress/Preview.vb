@@ -31,7 +31,7 @@ Namespace DevExpress.XtraPrinting
             source = grid
             cols = grid.VisibleColumns()
             rows = grid.RowItems()
-            pageFont = grid.Font
+            pageFont = grid.RowFont
             rowHeight = pageFont.Height + 6
             rowsPerPage = Math.Max(1, (PageHeight - 2 * PageMargin - 2 * rowHeight) \ rowHeight)
 
@@ -110,9 +110,9 @@ Namespace DevExpress.XtraPrinting
                     g.DrawString(PreviewLocalizer.Active.GetLocalizedString(PreviewStringId.NoDataToPrint), pageFont, Brushes.Black, PageMargin, PageMargin)
                     Return bmp
                 End If
-                ' Column widths scaled down to the printable width when the grid is wider.
+                ' Column widths spread over the printable width.
                 Dim total = Math.Max(1, cols.Sum(Function(c) c.Width))
-                Dim scale = Math.Min(1.0, (PageWidth - 2 * PageMargin) / total)
+                Dim scale = (PageWidth - 2 * PageMargin) / total
                 Dim widths = cols.Select(Function(c) CInt(c.Width * scale)).ToArray()
                 Dim y = PageMargin
                 DrawRow(g, fmt, bold, y, Function(i) cols(i).DisplayCaption, widths, Color.Gainsboro)
@@ -124,7 +124,7 @@ Namespace DevExpress.XtraPrinting
                     y += rowHeight
                 Next
                 If index = PageCount - 1 AndAlso source.ShowsFooter Then
-                    DrawRow(g, fmt, bold, y, Function(i) source.FooterText(cols(i)), widths, Color.WhiteSmoke)
+                    DrawRow(g, fmt, pageFont, y, Function(i) source.FooterText(cols(i)), widths, Color.WhiteSmoke)
                 End If
             End Using
             Return bmp

@@ -76,10 +76,21 @@ Public Class AdminTests
                          Dim staff As MiniPunch.SetUsersFrm = DirectCast(f, MiniPunch.SetUsersFrm)
                          staff.AddUserBtn.PerformClick()
                          shown = staff.UsersBindingSource.Count
+                         staff.AddUserBtn.PerformClick()
                          staff.UsersBindingSource.Position = staff.UsersBindingSource.Find("name", "Новиков")
                          staff.EditUserBtn.PerformClick()
+                         staff.AddUserBtn.PerformClick()
                          staff.CancelBtn.PerformClick()
                      End Sub)
+            ' Each add, also after an earlier add or an edit, starts from empty fields.
+            Dim addAnother = Sub(f As Form, name As String, code As String)
+                                 Dim edit As MiniPunch.EditUserFrm = DirectCast(f, MiniPunch.EditUserFrm)
+                                 Assert.Equal("", edit.UserNameTxt.Text)
+                                 Type(edit.UserNameTxt, name)
+                                 Type(edit.CodeTxt, code)
+                                 Type(edit.JobTxt, edit.PunchDataSet.Jobs.Select("JobTitle = 'Кассир'")(0)("JobID"))
+                                 edit.SaveUserBtn.PerformClick()
+                             End Sub
             ' A new employee: the job editor's new job is offered at once in the lookup.
             d.OnForm(Sub(f)
                          Dim edit As MiniPunch.EditUserFrm = DirectCast(f, MiniPunch.EditUserFrm)
@@ -96,6 +107,7 @@ Public Class AdminTests
                          DirectCast(f, MiniPunch.EditJobsFrm).AddJobBtn.PerformClick()
                          f.Close()
                      End Sub)
+            d.OnForm(Sub(f) addAnother(f, "Сидоров", "557"))
             ' Then edited: the code changes, the rest stays.
             d.OnForm(Sub(f)
                          Dim edit As MiniPunch.EditUserFrm = DirectCast(f, MiniPunch.EditUserFrm)
@@ -103,11 +115,13 @@ Public Class AdminTests
                          Type(edit.CodeTxt, "556")
                          edit.SaveUserBtn.PerformClick()
                      End Sub)
+            d.OnForm(Sub(f) addAnother(f, "Орлов", "558"))
             main.UsersBtn.PerformClick()
             Assert.Empty(d.Messages)
             Assert.Equal(2, shown)
         End Using
         Assert.Equal("Новиков|556|Новая должность|стажёр|1", Db.Scalar("SELECT name || '|' || code || '|' || ifnull(JobTitle, '-') || '|' || ifnull(Comment, '-') || '|' || Active FROM users LEFT JOIN Jobs ON users.JobID = Jobs.JobID WHERE name = 'Новиков'"))
+        Assert.Equal("Иванов 1,Новиков 556,Сидоров 557,Орлов 558", Db.Scalar("SELECT group_concat(name || ' ' || code) FROM (SELECT * FROM users ORDER BY id)"))
     End Sub
 
     <Fact>
