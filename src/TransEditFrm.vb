@@ -9,6 +9,8 @@ Public Class TransEditFrm
     Dim NewHours As Double
     Dim NewPaySumm As Double
     Dim NewSec As Long
+    ' True only when the last Пересчёт passed all its checks; Save writes nothing otherwise.
+    Dim Recalculated As Boolean
 
 #Region "FormLoad"
     Private Sub TransEditFrm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -50,6 +52,7 @@ Public Class TransEditFrm
 #End Region
 
     Private Sub RecalcTransBtn_Click(sender As Object, e As EventArgs) Handles RecalcTransBtn.Click
+        Recalculated = False
         If NewDateInPK.EditValue Is Nothing Or NewDateOutPK.EditValue Is Nothing Or _
         NewTimeInPK Is Nothing Or NewTimeOutPK Is Nothing Then
             MsgBox("Даты транзакции не выбраны.")
@@ -86,10 +89,12 @@ Public Class TransEditFrm
         NewPaySumm = Math.Round(TmpTar / 3600 * DateDiff(DateInterval.Second, NewInDate, NewOutDate), 2)
         NewSummLab.Text = CStr(NewPaySumm)
         NewSec = DateDiff(DateInterval.Second, NewInDate, NewOutDate)
+        Recalculated = True
     End Sub
 
     Private Sub UpdateTransBtn_Click(sender As Object, e As EventArgs) Handles UpdateTransBtn.Click
         RecalcTransBtn_Click(sender, e)
+        If Not Recalculated Then Exit Sub
         On Error GoTo err
         Dim Comm As New OleDb.OleDbCommand
         Dim Conn As New OleDb.OleDbConnection

@@ -296,10 +296,15 @@ Namespace DevExpress.XtraEditors
             End If
             Dim d As Date
             If Date.TryParse(text, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None, d) Then
-                value = d
+                value = OnTheDay(d)
                 Return True
             End If
             Return False
+        End Function
+
+        ''' <summary>The given day at EditValue's time of day: the box edits the date alone.</summary>
+        Private Function OnTheDay(day As Date) As Date
+            Return day.Date + If(TypeOf EditValue Is Date, CDate(EditValue).TimeOfDay, TimeSpan.Zero)
         End Function
 
         Protected Overrides Sub OnLeave(e As EventArgs)
@@ -315,7 +320,7 @@ Namespace DevExpress.XtraEditors
             MyBase.OnKeyDown(e)
         End Sub
 
-        ''' <summary>Opens a month calendar under the box; choosing a day sets EditValue to it.</summary>
+        ''' <summary>Opens a month calendar under the box; choosing a day sets the date of EditValue.</summary>
         Public Sub ShowCalendar()
             If dropDown IsNot Nothing Then dropDown.Close()
             Dim calendar As New MonthCalendar With {.MaxSelectionCount = 1}
@@ -325,7 +330,7 @@ Namespace DevExpress.XtraEditors
             dropDown.Items.Add(host)
             AddHandler calendar.DateSelected,
                 Sub(s, e)
-                    EditValue = e.Start.Date
+                    EditValue = OnTheDay(e.Start)
                     dropDown.Close()
                     Focus()
                 End Sub

@@ -200,13 +200,16 @@ Public Class ShiftTests
                          Type(edit.NewDateInPK, #3/4/2026#)
                          Type(edit.NewDateOutPK, #3/3/2026#)
                          edit.RecalcTransBtn.PerformClick()
+                         ' Сохранить refuses as Пересчёт does, writes nothing and leaves the window open.
                          Type(edit.NewDateInPK, #3/3/2026#)
-                         edit.RecalcTransBtn.PerformClick()
+                         edit.UpdateTransBtn.PerformClick()
+                         Assert.True(edit.Visible)
                          ' Same day, in 17:00 after out 08:00, with a job.
                          Type(edit.JobTxt, 100.0)
                          Type(edit.NewTimeInPK, #5:00:00 PM#)
                          Type(edit.NewTimeOutPK, #8:00:00 AM#)
-                         edit.RecalcTransBtn.PerformClick()
+                         edit.UpdateTransBtn.PerformClick()
+                         Assert.True(edit.Visible)
                          messages.AddRange(d.Messages)
                          edit.CancelBtn.PerformClick()
                      End Sub)
