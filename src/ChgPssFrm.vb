@@ -27,10 +27,14 @@ Public Class ChgPssFrm
 
         MainCmd.CommandText = "SELECT PPP FROM Settings "
         MainCnn.Open()
-        Rdr = MainCmd.ExecuteReader
-        Rdr.Read()
-        CurrPss = Rdr.GetValue(0).ToString()
-        Rdr.Close()
+        Try
+            Rdr = MainCmd.ExecuteReader
+            Rdr.Read()
+            CurrPss = Rdr.GetValue(0).ToString()
+            Rdr.Close()
+        Finally
+            MainCnn.Close()
+        End Try
 
         If CurrPssTxt.Text = "" Then
             MsgBox("Текущий пароль не введен.")
@@ -68,7 +72,12 @@ Public Class ChgPssFrm
 
         MainCmd.CommandText = "UPDATE Settings SET PPP = ?"
         MainCmd.Parameters.AddWithValue("@PPP", NewPssTxt.Text)
-        MainCmd.ExecuteNonQuery()
+        MainCnn.Open()
+        Try
+            MainCmd.ExecuteNonQuery()
+        Finally
+            MainCnn.Close()
+        End Try
 
         CurrPssTxt.Text = ""
         NewPssTxt.Text = ""

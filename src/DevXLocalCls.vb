@@ -429,9 +429,9 @@ Public Class DevXLocalCls
                 Return "Очистить элементы"
 
             Case Else
-                ' Any id without a Case returns its enum member name. Untranslated captions
-                ' therefore show the GridStringId identifier text rather than Russian wording.
-                Return id.ToString
+                ' Any id without a Case gets the base localizer's text, so untranslated captions
+                ' and format strings keep their wording and placeholders.
+                Return MyBase.GetLocalizedString(id)
         End Select
     End Function
 End Class

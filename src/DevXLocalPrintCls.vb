@@ -2,8 +2,7 @@ Imports DevExpress.XtraPrinting.Localization
 
 ''' <summary>
 ''' Russian localizer for the XtraPrinting preview and export UI. Only GetLocalizedString is
-''' overridden, and it never calls the base class. Every PreviewStringId value not listed below
-''' falls through to its enum name.
+''' overridden. Every PreviewStringId value not listed below falls through to the base class.
 ''' </summary>
 Public Class DevXLocalPrintCls
     Inherits PreviewLocalizer
@@ -18,9 +17,8 @@ Public Class DevXLocalPrintCls
     End Property
 
     ''' <summary>
-    ''' Maps each id to fixed Russian text. The result is never Nothing, because listed ids return a
-    ''' literal and all other ids return their enum name. Calling it has no side effects, so
-    ''' repeated calls with the same id give the same string.
+    ''' Maps each id to fixed Russian text; all other ids get the base class's text. Calling it has
+    ''' no side effects, so repeated calls with the same id give the same string.
     ''' </summary>
     Public Overrides Function GetLocalizedString(ByVal id As PreviewStringId) As String
         ' Each listed Case assigns ss, and Case Else returns before reaching the final Return. So
@@ -90,7 +88,7 @@ Public Class DevXLocalPrintCls
             Case 114
                 ss = "Ошибка при печати документа"
             Case 115
-                ss = "Выбранный принтер не поддерживает такой размер бумаги.\nПечатать?"
+                ss = "Выбранный принтер не поддерживает такой размер бумаги." & vbCrLf & "Печатать?"
             Case 116
                 ss = "Предупреждение!"
             Case 6
@@ -1057,10 +1055,9 @@ Public Class DevXLocalPrintCls
                 ss = "Пароль на открытие документа"
             Case 146
                 ss = "Путь слишком длинный. Попробуйте его сократить."
-            ' Returns the enum member name, not the library's own text. For a value with no named
-            ' member, Enum.ToString gives its digits, so 9999 returns "9999".
+            ' Any other id gets the base localizer's text.
             Case Else
-                Return id.ToString()
+                Return MyBase.GetLocalizedString(id)
         End Select
         ' This is reached only from a listed Case, all of which assign ss.
         Return ss

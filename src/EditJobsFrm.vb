@@ -28,6 +28,8 @@ Err_addRecord:
         ' Обрабатываем ошибку при обновлении таблицы Jobs
         If Err.Number = 5 Then
             MsgBox("Должность с названием 'Новая должность' уже существует.")
+        Else
+            MsgBox(Err.Number & " - " & Err.Description)
         End If
 
     End Sub
@@ -46,6 +48,8 @@ Err_closeRecord:
         ' Обрабатываем ошибку при обновлении таблицы Jobs
         If Err.Number = 5 Then
             MsgBox("Должность с таким названием  уже существует или введена пустая строка.")
+        Else
+            MsgBox(Err.Number & " - " & Err.Description)
         End If
 
     End Sub
@@ -117,6 +121,8 @@ Err_changeRecord:
         ' Обрабатываем ошибку при обновлении таблицы Jobs
         If Err.Number = 5 Then
             MsgBox("Должность с таким названием  уже существует или введена пустая строка.")
+        Else
+            MsgBox(Err.Number & " - " & Err.Description)
         End If
 
     End Sub

@@ -71,6 +71,7 @@ Public Class EditUserFrm
             RetBl = False
         End If
         sqlRdr.Close()
+        Cnn.Close()
         ' A code that matches the settings code is also refused. Quotes are doubled so the code
         ' stays inside the SQL literal.
         If GetDBValue("Settings", "PPP", "WHERE PPP = '" & Replace(cCode, "'", "''") & "'") <> "" Then

@@ -45,11 +45,13 @@ Module GlobalMod
             If gMyReader.HasRows = False Then
                 GetDBValue = ""
                 gMyReader.Close()
+                gMyConnection.Close()
                 Exit Function
             End If
 
             GetDBValue = gMyReader.GetValue(0)
             gMyReader.Close()
+            gMyConnection.Close()
         Catch Ex As Exception
             MsgBox(Ex.Message)
 
@@ -64,20 +66,22 @@ Module GlobalMod
         Dim myTariff As Double
 
         ' The hourly rate is copied into the transaction at clock-in, and clock-out prices the
-        ' shift from that stored value.
+        ' shift from that stored value. It is written with a point whatever the culture, as SQL
+        ' reads numbers.
         myTariff = GetDBValue("Users", "Jobs.HourPaym", _
             "INNER JOIN Jobs ON users.JobID = Jobs.JobID WHERE " & _
-            "(((users.id)=" & CurrentUserId & "))")
+            "(((users.id)=" & pUserid & "))")
 
         gMyConnection.ConnectionString = My.Settings.GlobalCnn
         gMyCommanad.Connection = gMyConnection
         gMyCommanad.CommandType = CommandType.Text
         gMyCommanad.CommandText = "INSERT INTO Transactions " & _
                         "(UserId,Indate,Tariff) VALUES (" & pUserid & ",'" & _
-                        Date.Now.ToString & "'," & myTariff & ")"
+                        Date.Now.ToString & "'," & myTariff.ToString(Globalization.CultureInfo.InvariantCulture) & ")"
 
         gMyConnection.Open()
         gMyCommanad.ExecuteNonQuery()
+        gMyConnection.Close()
 
         PunchUserIn = True
 
@@ -85,6 +89,7 @@ Module GlobalMod
 
 Err:
         MsgBox(Err().Number & " - " & Err().Description)
+        gMyConnection.Close()
 
         PunchUserIn = False
     End Function
@@ -127,15 +132,17 @@ Err:
             ",TotalSeconds = DateDiff('s',Transactions.InDate,'" & Date.Now.ToString & "')" & _
             ",TotalHours = Round(DateDiff('s',Transactions.InDate,'" & Date.Now.ToString & "')/60/60,4)" & _
             ",TransClosed = 1 WHERE UserId = " & _
-            CurrentUserId & " AND TransClosed = 0"
+            pUserid & " AND TransClosed = 0"
 
         gMyConnection.Open()
         gMyCommanad.ExecuteNonQuery()
+        gMyConnection.Close()
         PunchUserOut = True
         Exit Function
 
 Err:
         MsgBox(Err().Number & " - " & Err().Description)
+        gMyConnection.Close()
         PunchUserOut = False
 
     End Function

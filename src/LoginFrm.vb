@@ -39,6 +39,7 @@ Public Class LoginFrm
             Process.Start("http://vendor.example")
         End If
         cmds.Close()
+        cnn.Close()
 
     End Sub
 
@@ -87,6 +88,7 @@ Public Class LoginFrm
 
             If Not r.HasRows Then
                 r.Close()
+                cnn.Close()
                 MsgBox("Сотрудника с таким паролем не существует")
                 LoginTxt.Text = ""
                 Exit Sub
@@ -97,17 +99,21 @@ Public Class LoginFrm
                 active = r.GetValue(1)
 
                 If Not active Then
+                    r.Close()
+                    cnn.Close()
                     MsgBox("Сотрудник не активен.")
                     LoginTxt.Text = ""
                     Exit Sub
                 End If
             End If
             r.Close()
+            cnn.Close()
 
             LoginTxt.Text = ""
             Me.Hide()
             UserRegFrm.ShowDialog()
         Else
+            cnn.Close()
 
             LoginTxt.Text = ""
             Me.Hide()

@@ -39,6 +39,7 @@ Public Class SettingsFrm
         mycmd.CommandText = "DELETE FROM Transactions WHERE (Transactions.InDate >= #" & Month(ClearFromPK.EditValue) & "/" & DateAndTime.Day(ClearFromPK.EditValue) & "/" & Year(ClearFromPK.EditValue) & " 0:00:00#) And (Transactions.OutDate <= #" & Month(ClearTillPK.EditValue) & "/" & DateAndTime.Day(ClearTillPK.EditValue) & "/" & Year(ClearTillPK.EditValue) & " 0:00:00#) AND (Transactions.TransClosed = true)"
         mycnn.Open()
         mycmd.ExecuteNonQuery()
+        mycnn.Close()
         MsgBox("Данные за выбранный период удалены.")
     End Sub
 

@@ -47,6 +47,7 @@ Public Class TransEditFrm
         NewTimeInPK.Time = rdr.GetValue(2).ToString
         NewTimeOutPK.Time = rdr.GetValue(3).ToString
         rdr.Close()
+        Conn.Close()
 
     End Sub
 #End Region
@@ -54,7 +55,7 @@ Public Class TransEditFrm
     Private Sub RecalcTransBtn_Click(sender As Object, e As EventArgs) Handles RecalcTransBtn.Click
         Recalculated = False
         If NewDateInPK.EditValue Is Nothing Or NewDateOutPK.EditValue Is Nothing Or _
-        NewTimeInPK Is Nothing Or NewTimeOutPK Is Nothing Then
+        NewTimeInPK.EditValue Is Nothing Or NewTimeOutPK.EditValue Is Nothing Then
             MsgBox("Даты транзакции не выбраны.")
             Exit Sub
         End If
@@ -114,9 +115,11 @@ Public Class TransEditFrm
         Comm.Parameters.AddWithValue("tid", EditedTransId)
         Conn.Open()
         Comm.ExecuteNonQuery()
+        Conn.Close()
         Me.Close()
         Exit Sub
 err:
         MsgBox(Err.Number & " - " & Err.Description)
+        Conn.Close()
     End Sub
 End Class

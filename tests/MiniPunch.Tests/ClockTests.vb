@@ -16,8 +16,9 @@ Public Class ClockTests
     <Fact>
     Public Sub EmployeeClocksInThenOutAndTheShiftIsPricedFromItsRate()
         Db.Fresh()
-        Dim id As Long = Db.AddUser("Иванов", "1234", "Кассир", 12)
-        ' A Russian desktop writes dates as dd.MM.yyyy, and the program sends them as text.
+        Dim id As Long = Db.AddUser("Иванов", "1234", "Кассир", 12.5)
+        ' A Russian desktop writes dates as dd.MM.yyyy and 12,5 with a comma, and the program sends
+        ' them as text.
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ru-RU")
         Try
             Using d As New Dialogs()
@@ -25,7 +26,7 @@ Public Class ClockTests
                 Assert.Equal("Иванов", Punch(d, "1234"))
                 Dim inDate As Date = CDate(Db.Scalar("SELECT InDate FROM Transactions WHERE UserId = " & id & " AND TransClosed = 0"))
                 Assert.InRange((Date.Now - inDate).TotalSeconds, -2, 5)
-                Assert.Equal(12.0, CDbl(Db.Scalar("SELECT Tariff FROM Transactions")))
+                Assert.Equal(12.5, CDbl(Db.Scalar("SELECT Tariff FROM Transactions")))
 
                 Db.Exec("UPDATE Transactions SET InDate = @p0", Db.Stored(Date.Now.AddSeconds(-5400)))
                 Punch(d, "1234")
@@ -37,7 +38,7 @@ Public Class ClockTests
         Dim seconds As Double = CDbl(Db.Scalar("SELECT TotalSeconds FROM Transactions"))
         Assert.InRange(seconds, 5400, 5410)
         Assert.Equal(Math.Round(seconds / 3600, 4), CDbl(Db.Scalar("SELECT TotalHours FROM Transactions")))
-        Assert.Equal(Math.Round(12 / 3600 * seconds, 2), CDbl(Db.Scalar("SELECT TotalCost FROM Transactions")))
+        Assert.Equal(Math.Round(12.5 / 3600 * seconds, 2), CDbl(Db.Scalar("SELECT TotalCost FROM Transactions")))
         Assert.True(CBool(Db.Scalar("SELECT TransClosed FROM Transactions")))
         Assert.NotNull(Db.Scalar("SELECT OutDate FROM Transactions"))
     End Sub
