@@ -29,17 +29,17 @@ Module GlobalMod
         Optional ByVal gParam$ = "") As Object
 
         Dim gMyConnection As New OleDbConnection
-        Dim gMyCommanad As New OleDbCommand
+        Dim gMyCommand As New OleDbCommand
         Dim gMyReader As OleDbDataReader
 
         Try
             gMyConnection.ConnectionString = My.Settings.GlobalCnn
-            gMyCommanad.Connection = gMyConnection
-            gMyCommanad.CommandType = CommandType.Text
-            gMyCommanad.CommandText = "SELECT " & gColumnName & " FROM " & _
+            gMyCommand.Connection = gMyConnection
+            gMyCommand.CommandType = CommandType.Text
+            gMyCommand.CommandText = "SELECT " & gColumnName & " FROM " & _
                             gTableName & " " & gParam
             gMyConnection.Open()
-            gMyReader = gMyCommanad.ExecuteReader()
+            gMyReader = gMyCommand.ExecuteReader()
             gMyReader.Read()
 
             If gMyReader.HasRows = False Then
@@ -62,7 +62,7 @@ Module GlobalMod
     Function PunchUserIn(ByVal pUserid As Long) As Boolean
         On Error GoTo Err
         Dim gMyConnection As New OleDbConnection
-        Dim gMyCommanad As New OleDbCommand
+        Dim gMyCommand As New OleDbCommand
         Dim myTariff As Double
 
         ' The hourly rate is copied into the transaction at clock-in, and clock-out prices the
@@ -73,14 +73,14 @@ Module GlobalMod
             "(((users.id)=" & pUserid & "))")
 
         gMyConnection.ConnectionString = My.Settings.GlobalCnn
-        gMyCommanad.Connection = gMyConnection
-        gMyCommanad.CommandType = CommandType.Text
-        gMyCommanad.CommandText = "INSERT INTO Transactions " & _
+        gMyCommand.Connection = gMyConnection
+        gMyCommand.CommandType = CommandType.Text
+        gMyCommand.CommandText = "INSERT INTO Transactions " & _
                         "(UserId,Indate,Tariff) VALUES (" & pUserid & ",'" & _
                         Date.Now.ToString & "'," & myTariff.ToString(Globalization.CultureInfo.InvariantCulture) & ")"
 
         gMyConnection.Open()
-        gMyCommanad.ExecuteNonQuery()
+        gMyCommand.ExecuteNonQuery()
         gMyConnection.Close()
 
         PunchUserIn = True
@@ -118,15 +118,15 @@ Err:
     Function PunchUserOut(ByVal pUserid As Long) As Boolean
         On Error GoTo Err
         Dim gMyConnection As New OleDbConnection
-        Dim gMyCommanad As New OleDbCommand
+        Dim gMyCommand As New OleDbCommand
 
         gMyConnection.ConnectionString = My.Settings.GlobalCnn
-        gMyCommanad.Connection = gMyConnection
-        gMyCommanad.CommandType = CommandType.Text
+        gMyCommand.Connection = gMyConnection
+        gMyCommand.CommandType = CommandType.Text
 
         ' Every open transaction of the user is closed. For example, a rate of 12 over 5400
         ' seconds gives a cost of 18.00 and 1.5 hours.
-        gMyCommanad.CommandText = "UPDATE Transactions SET OutDate  = '" & _
+        gMyCommand.CommandText = "UPDATE Transactions SET OutDate  = '" & _
             Date.Now.ToString & "' " & _
             ",TotalCost = round(tariff/3600*DateDiff('s',Transactions.InDate,'" & Date.Now.ToString & "'),2)" & _
             ",TotalSeconds = DateDiff('s',Transactions.InDate,'" & Date.Now.ToString & "')" & _
@@ -135,7 +135,7 @@ Err:
             pUserid & " AND TransClosed = 0"
 
         gMyConnection.Open()
-        gMyCommanad.ExecuteNonQuery()
+        gMyCommand.ExecuteNonQuery()
         gMyConnection.Close()
         PunchUserOut = True
         Exit Function
