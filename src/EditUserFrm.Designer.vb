@@ -38,7 +38,7 @@ Partial Class EditUserFrm
         Me.LabelControl4 = New DevExpress.XtraEditors.LabelControl()
         Me.LabelControl5 = New DevExpress.XtraEditors.LabelControl()
         Me.LabelControl6 = New DevExpress.XtraEditors.LabelControl()
-        Me.SelJobTxt = New DevExpress.XtraEditors.SimpleButton()
+        Me.SelJobBtn = New DevExpress.XtraEditors.SimpleButton()
         Me.ActiveCh = New DevExpress.XtraEditors.CheckEdit()
         CType(Me.UserNameTxt.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UsersBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -202,23 +202,23 @@ Partial Class EditUserFrm
         Me.LabelControl6.TabIndex = 14
         Me.LabelControl6.Text = "Комментарий:"
         '
-        'SelJobTxt
+        'SelJobBtn
         '
-        Me.SelJobTxt.Anchor = System.Windows.Forms.AnchorStyles.None
-        Me.SelJobTxt.Appearance.BackColor = System.Drawing.Color.White
-        Me.SelJobTxt.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.SelJobTxt.Appearance.BorderColor = System.Drawing.Color.Silver
-        Me.SelJobTxt.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.SelJobTxt.Appearance.Options.UseBackColor = True
-        Me.SelJobTxt.Appearance.Options.UseBorderColor = True
-        Me.SelJobTxt.Appearance.Options.UseFont = True
-        Me.SelJobTxt.Location = New System.Drawing.Point(401, 124)
-        Me.SelJobTxt.LookAndFeel.SkinName = "Black"
-        Me.SelJobTxt.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.Office2003
-        Me.SelJobTxt.Name = "SelJobTxt"
-        Me.SelJobTxt.Size = New System.Drawing.Size(29, 21)
-        Me.SelJobTxt.TabIndex = 6
-        Me.SelJobTxt.Text = "..."
+        Me.SelJobBtn.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.SelJobBtn.Appearance.BackColor = System.Drawing.Color.White
+        Me.SelJobBtn.Appearance.BackColor2 = System.Drawing.Color.Silver
+        Me.SelJobBtn.Appearance.BorderColor = System.Drawing.Color.Silver
+        Me.SelJobBtn.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.SelJobBtn.Appearance.Options.UseBackColor = True
+        Me.SelJobBtn.Appearance.Options.UseBorderColor = True
+        Me.SelJobBtn.Appearance.Options.UseFont = True
+        Me.SelJobBtn.Location = New System.Drawing.Point(401, 124)
+        Me.SelJobBtn.LookAndFeel.SkinName = "Black"
+        Me.SelJobBtn.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.Office2003
+        Me.SelJobBtn.Name = "SelJobBtn"
+        Me.SelJobBtn.Size = New System.Drawing.Size(29, 21)
+        Me.SelJobBtn.TabIndex = 6
+        Me.SelJobBtn.Text = "..."
         '
         'ActiveCh
         '
@@ -245,7 +245,7 @@ Partial Class EditUserFrm
         Me.ClientSize = New System.Drawing.Size(451, 300)
         Me.ControlBox = False
         Me.Controls.Add(Me.ActiveCh)
-        Me.Controls.Add(Me.SelJobTxt)
+        Me.Controls.Add(Me.SelJobBtn)
         Me.Controls.Add(Me.LabelControl6)
         Me.Controls.Add(Me.LabelControl5)
         Me.Controls.Add(Me.LabelControl4)
@@ -294,6 +294,6 @@ Partial Class EditUserFrm
     Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents SelJobTxt As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SelJobBtn As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents ActiveCh As DevExpress.XtraEditors.CheckEdit
 End Class

@@ -86,7 +86,7 @@ Public Class EditUserFrm
         Me.Close()
     End Sub
 
-    Private Sub SelJobTxt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelJobTxt.Click
+    Private Sub SelJobBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelJobBtn.Click
         My.Forms.EditJobsFrm.ShowDialog()
         Me.JobsTableAdapter.GetData()
         Me.JobsTableAdapter.Fill(Me.PunchDataSet.Jobs)

@@ -52,7 +52,7 @@ Partial Class TransSelectFrm
         Me.colJobID = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.AllTransRepTableAdapter = New MiniPunch.PunchDataSetTableAdapters.AllTransRepTableAdapter()
         Me.PickUserNoneBtn = New DevExpress.XtraEditors.SimpleButton()
-        Me.SelTillNonePK = New DevExpress.XtraEditors.SimpleButton()
+        Me.SelTillNoneBtn = New DevExpress.XtraEditors.SimpleButton()
         Me.SelFromNoneBtn = New DevExpress.XtraEditors.SimpleButton()
         CType(Me.SelTillPK.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.SelTillPK.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -345,23 +345,23 @@ Partial Class TransSelectFrm
         Me.PickUserNoneBtn.TabIndex = 35
         Me.PickUserNoneBtn.Text = "X"
         '
-        'SelTillNonePK
+        'SelTillNoneBtn
         '
-        Me.SelTillNonePK.Anchor = System.Windows.Forms.AnchorStyles.None
-        Me.SelTillNonePK.Appearance.BackColor = System.Drawing.Color.White
-        Me.SelTillNonePK.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.SelTillNonePK.Appearance.BorderColor = System.Drawing.Color.Silver
-        Me.SelTillNonePK.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.SelTillNonePK.Appearance.Options.UseBackColor = True
-        Me.SelTillNonePK.Appearance.Options.UseBorderColor = True
-        Me.SelTillNonePK.Appearance.Options.UseFont = True
-        Me.SelTillNonePK.Location = New System.Drawing.Point(213, 44)
-        Me.SelTillNonePK.LookAndFeel.SkinName = "Black"
-        Me.SelTillNonePK.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.Office2003
-        Me.SelTillNonePK.Name = "SelTillNonePK"
-        Me.SelTillNonePK.Size = New System.Drawing.Size(29, 21)
-        Me.SelTillNonePK.TabIndex = 36
-        Me.SelTillNonePK.Text = "X"
+        Me.SelTillNoneBtn.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.SelTillNoneBtn.Appearance.BackColor = System.Drawing.Color.White
+        Me.SelTillNoneBtn.Appearance.BackColor2 = System.Drawing.Color.Silver
+        Me.SelTillNoneBtn.Appearance.BorderColor = System.Drawing.Color.Silver
+        Me.SelTillNoneBtn.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.SelTillNoneBtn.Appearance.Options.UseBackColor = True
+        Me.SelTillNoneBtn.Appearance.Options.UseBorderColor = True
+        Me.SelTillNoneBtn.Appearance.Options.UseFont = True
+        Me.SelTillNoneBtn.Location = New System.Drawing.Point(213, 44)
+        Me.SelTillNoneBtn.LookAndFeel.SkinName = "Black"
+        Me.SelTillNoneBtn.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.Office2003
+        Me.SelTillNoneBtn.Name = "SelTillNoneBtn"
+        Me.SelTillNoneBtn.Size = New System.Drawing.Size(29, 21)
+        Me.SelTillNoneBtn.TabIndex = 36
+        Me.SelTillNoneBtn.Text = "X"
         '
         'SelFromNoneBtn
         '
@@ -391,7 +391,7 @@ Partial Class TransSelectFrm
         Me.CancelButton = Me.CancelBtn
         Me.ClientSize = New System.Drawing.Size(744, 408)
         Me.Controls.Add(Me.SelFromNoneBtn)
-        Me.Controls.Add(Me.SelTillNonePK)
+        Me.Controls.Add(Me.SelTillNoneBtn)
         Me.Controls.Add(Me.PickUserNoneBtn)
         Me.Controls.Add(Me.TransGrd)
         Me.Controls.Add(Me.SelUserPK)
@@ -456,7 +456,7 @@ Partial Class TransSelectFrm
     Friend WithEvents colJobTitle As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colJobID As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents PickUserNoneBtn As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents SelTillNonePK As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SelTillNoneBtn As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents SelFromNoneBtn As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
 End Class

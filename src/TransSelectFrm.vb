@@ -155,7 +155,7 @@ Public Class TransSelectFrm
 
     End Sub
 
-    Private Sub SelTillNonePK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelTillNonePK.Click
+    Private Sub SelTillNoneBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelTillNoneBtn.Click
 
         SelTillPK.EditValue = Nothing
 

@@ -95,7 +95,7 @@ Public Class AdminTests
             d.OnForm(Sub(f)
                          Dim edit As MiniPunch.EditUserFrm = DirectCast(f, MiniPunch.EditUserFrm)
                          Assert.True(edit.ActiveCh.Checked)
-                         edit.SelJobTxt.PerformClick()
+                         edit.SelJobBtn.PerformClick()
                          Dialogs.Activate(edit)
                          Type(edit.UserNameTxt, "Новиков")
                          Type(edit.CodeTxt, "555")

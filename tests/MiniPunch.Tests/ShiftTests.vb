@@ -104,7 +104,7 @@ Public Class ShiftTests
             sel.SearchUserBtn.PerformClick()
             Assert.Equal("Петров3,Иванов5", Shown(sel.AllTransRepBindingSource))
             sel.SelFromNoneBtn.PerformClick()
-            sel.SelTillNonePK.PerformClick()
+            sel.SelTillNoneBtn.PerformClick()
             Assert.Null(sel.SelDateFromPK.EditValue)
             Assert.Null(sel.SelTillPK.EditValue)
             sel.SearchUserBtn.PerformClick()
