@@ -22,7 +22,7 @@ Public Class LoginFrm
         ' предупредим насчет пароля по умолчанию
         Dim cmd As New OleDb.OleDbCommand
         Dim cnn As New OleDb.OleDbConnection
-        Dim cmds As OleDb.OleDbDataReader
+        Dim rdr As OleDb.OleDbDataReader
 
         cnn.ConnectionString = My.Settings.GlobalCnn
         cmd.Connection = cnn
@@ -30,15 +30,15 @@ Public Class LoginFrm
 
         cmd.CommandText = "SELECT count(PPP) FROM Settings WHERE PPP ='111'"
         cnn.Open()
-        cmds = cmd.ExecuteReader()
-        cmds.Read()
+        rdr = cmd.ExecuteReader()
+        rdr.Read()
         ' Any nonzero count means the default password is still set. The message and browser
         ' launch repeat on every load until it is changed.
-        If cmds.GetValue(0) <> 0 Then
+        If rdr.GetValue(0) <> 0 Then
             MsgBox("Пароль по умолчанию 111." + Chr(13) + "Cмените пароль (настройка>изменить пароль), чтобы программа не переходила на сайт vendor.example и не появлялось это сообщение !!!")
             Process.Start("http://vendor.example")
         End If
-        cmds.Close()
+        rdr.Close()
         cnn.Close()
 
     End Sub
@@ -49,7 +49,7 @@ Public Class LoginFrm
         Dim cmd As New OleDb.OleDbCommand
         Dim cnn As New OleDb.OleDbConnection
         Dim rows As Boolean
-        Dim cmds As OleDb.OleDbDataReader
+        Dim rdr As OleDb.OleDbDataReader
 
         rows = False
 
@@ -64,14 +64,14 @@ Public Class LoginFrm
         cmd.Parameters.AddWithValue("?", LoginTxt.Text)
         cnn.Open()
 
-        cmds = cmd.ExecuteReader()
-        cmds.Read()
-        If cmds.GetValue(0) = 0 Then
+        rdr = cmd.ExecuteReader()
+        rdr.Read()
+        If rdr.GetValue(0) = 0 Then
             rows = False
         Else
             rows = True
         End If
-        cmds.Close()
+        rdr.Close()
 
         If rows = False Then ' проверка кода пользователя
             cmd.CommandText = "SELECT id,active FROM USERS WHERE code = ?"
