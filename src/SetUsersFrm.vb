@@ -62,7 +62,7 @@ Public Class SetUsersFrm
             Exit Sub
         End If
         If MsgBox("Удалить пользователя ?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
-        If GetDBValue("Transactions", "userid", CStr("WHERE UserId = " & Me.GridView1.GetFocusedRowCellValue("id"))).ToString = "" Then
+        If GetDBValue("Transactions", "userid", "WHERE UserId = " & Me.GridView1.GetFocusedRowCellValue("id")).ToString = "" Then
             UsersBindingSource.RemoveCurrent()
             Me.UsersTableAdapter.Update(Me.PunchDataSet.users)
         Else

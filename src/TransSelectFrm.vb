@@ -169,7 +169,7 @@ Public Class TransSelectFrm
             Exit Sub
         End If
 
-        EditedTransId = GridView1.GetFocusedDataRow.Item("tid").ToString
+        EditedTransId = GridView1.GetFocusedDataRow.Item("tid")
 
 
         TransEditFrm.ShowDialog()

@@ -11,11 +11,9 @@ Public Class UserRegFrm
         DigitalGauge1.Text = CStr(Date.Now)
 
         UserNameLab.Text = GetDBValue("users", "name", "WHERE id = " & CurrentUserId).ToString
-        Dim CurrentTransactions As String = CStr(GetDBValue("transactions", "Count(tid)", "WHERE UserId = " & CurrentUserId & " AND TransClosed = 0"))
-
         ' Any nonzero count of open transactions (TransClosed = 0) means a shift is already
         ' running, so the button must end it.
-        If CType(CurrentTransactions, Double) = 0 Then
+        If GetDBValue("transactions", "Count(tid)", "WHERE UserId = " & CurrentUserId & " AND TransClosed = 0") = 0 Then
             PunchState = False
         Else
             PunchState = True
