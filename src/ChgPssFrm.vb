@@ -10,11 +10,7 @@ Public Class ChgPssFrm
 
     End Sub
 
-    Private Sub ConfPssBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-    End Sub
-
-    Private Sub ConfPssBtn_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfPssBtn.Click
+    Private Sub ConfPssBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfPssBtn.Click
         Dim Rdr As OleDbDataReader
         Dim MainCmd As New OleDbCommand
         Dim MainCnn As New OleDbConnection
